@@ -1,6 +1,3 @@
-Imports System.ComponentModel
-Imports System.IO
-
 ' Runs each job of the form in a working folder of its own, where Mono (MONO_IOMAP=all) finds the
 ' program's C:\temp\... files as C:/temp/... and c:\temp\... as c:/temp/...
 Public Class FormTests
@@ -57,6 +54,8 @@ Public Class FormTests
         List_Box_1.My.MyApplication.Main(New String() {})
         Assert.True(opened.IsDisposed)
         Assert.Equal(PostText, opened.TextBox1.Text)
+        ' Centred: the margins left and right of the window differ by no more than a pixel.
+        Assert.InRange(Screen.PrimaryScreen.WorkingArea.Width - opened.Width - 2 * opened.Left, -1, 1)
     End Sub
 
     <Fact>
