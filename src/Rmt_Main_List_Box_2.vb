@@ -24,8 +24,8 @@ Public Class Rmt_Main_List_Box_2
         ' ++++ all its conents must Saving to the Clipboard.
         Dim SavetheText As String
         SavetheText = TextBox1.Text
-        'saving string to clipboard
-        My.Computer.Clipboard.SetText(SavetheText)
+        'saving string to clipboard; an empty text can't be set, so it leaves the clipboard as it was
+        If SavetheText <> "" Then My.Computer.Clipboard.SetText(SavetheText)
 
     End Sub
 
@@ -79,10 +79,12 @@ Public Class Rmt_Main_List_Box_2
                 ' A .vbs path starts through its file association, so Windows Script Host runs it.
                 ScriptProcess.StartInfo = New ProcessStartInfo("c:\temp\splice.vbs")
                 ScriptProcess.Start()
-                ' From here on, errors from the beeps and the delete are ignored.
+                ' From here on, errors from the beeps, the wait and the delete are ignored.
                 On Error Resume Next
                 Console.Beep(4000, 500)
                 Console.Beep(3000, 10)
+                ' The script is deleted only once it has run.
+                ScriptProcess.WaitForExit()
                 If My.Computer.FileSystem.FileExists("c:\temp\splice.vbs") Then
                     My.Computer.FileSystem.DeleteFile("c:\temp\splice.vbs")
                 End If

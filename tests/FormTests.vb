@@ -64,6 +64,19 @@ Public Class FormTests
         Assert.Equal(PostText, form.TextBox1.Text)
         Assert.Equal(1, BoxesClosed)
         Assert.Equal(PostText, Clipboard.GetText())
+        ' An empty text loads too, and leaves the clipboard as it was.
+        File.WriteAllText("C:/temp/post.txt", "")
+        Clipboard.SetText(Marker)
+        Dim failure As Exception = Nothing
+        Dim catcher As Threading.ThreadExceptionEventHandler = Sub(sender, e) failure = e.Exception
+        AddHandler Application.ThreadException, catcher
+        Dim emptyForm As New Rmt_Main_List_Box_2
+        emptyForm.Show()
+        RemoveHandler Application.ThreadException, catcher
+        Assert.Null(failure)
+        Assert.Equal("", emptyForm.TextBox1.Text)
+        Assert.Equal(2, BoxesClosed)
+        Assert.Equal(Marker, Clipboard.GetText())
     End Sub
 
     <Fact>
