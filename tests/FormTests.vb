@@ -43,6 +43,16 @@ Public Class FormTests
         Return form
     End Function
 
+    ' Shows the form and returns what its Load threw: Mono hands that to Application.ThreadException, not out of Show.
+    Private Shared Function LoadFailureOf(form As Rmt_Main_List_Box_2) As Exception
+        Dim failure As Exception = Nothing
+        Dim catcher As Threading.ThreadExceptionEventHandler = Sub(sender, e) failure = e.Exception
+        AddHandler Application.ThreadException, catcher
+        form.Show()
+        RemoveHandler Application.ThreadException, catcher
+        Return failure
+    End Function
+
     <Fact>
     Public Sub StartOpensTheFormAndLoadsItUntilCloseEndsTheProgram()
         EnterFolder("settings", "", "", "C:\temp\post.txt")
@@ -67,13 +77,8 @@ Public Class FormTests
         ' An empty text loads too, and leaves the clipboard as it was.
         File.WriteAllText("C:/temp/post.txt", "")
         Clipboard.SetText(Marker)
-        Dim failure As Exception = Nothing
-        Dim catcher As Threading.ThreadExceptionEventHandler = Sub(sender, e) failure = e.Exception
-        AddHandler Application.ThreadException, catcher
         Dim emptyForm As New Rmt_Main_List_Box_2
-        emptyForm.Show()
-        RemoveHandler Application.ThreadException, catcher
-        Assert.Null(failure)
+        Assert.Null(LoadFailureOf(emptyForm))
         Assert.Equal("", emptyForm.TextBox1.Text)
         Assert.Equal(2, BoxesClosed)
         Assert.Equal(Marker, Clipboard.GetText())
@@ -83,13 +88,7 @@ Public Class FormTests
     Public Sub LoadWithFewerThanFourSettingsLinesFailsBeforeTheClipboard()
         EnterFolder("settings", "", "")
         Clipboard.SetText(Marker)
-        Dim failure As Exception = Nothing
-        Dim catcher As Threading.ThreadExceptionEventHandler = Sub(sender, e) failure = e.Exception
-        AddHandler Application.ThreadException, catcher
-        Dim form As New Rmt_Main_List_Box_2
-        form.Show()
-        RemoveHandler Application.ThreadException, catcher
-        Assert.IsType(Of ArgumentNullException)(failure)
+        Assert.IsType(Of ArgumentNullException)(LoadFailureOf(New Rmt_Main_List_Box_2))
         Assert.Equal(0, BoxesClosed)
         Assert.Equal(Marker, Clipboard.GetText())
     End Sub
