@@ -3,21 +3,21 @@ Public Class Rmt_Main_List_Box_2
     Private Sub Rmt_Main_List_Box_2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.CenterToScreen()
 
-        Dim srLegit As System.IO.StreamReader
+        Dim srSettings As System.IO.StreamReader
         ' The settings file must have at least four lines. Only the fourth is used, as the path of
         ' the text to show, and fewer lines make ReadAllText fail.
-        srLegit = My.Computer.FileSystem.OpenTextFileReader("C:\temp\email.txt")
+        srSettings = My.Computer.FileSystem.OpenTextFileReader("C:\temp\email.txt")
         Dim LineOfText1 As String
-        LineOfText1 = srLegit.ReadLine()
+        LineOfText1 = srSettings.ReadLine()
         Dim Email As String
-        Email = srLegit.ReadLine()
+        Email = srSettings.ReadLine()
         Dim EmailAlternateName As String
-        EmailAlternateName = srLegit.ReadLine()
-        Dim ekoProcess As String
-        ekoProcess = srLegit.ReadLine()
-        srLegit.Close()
+        EmailAlternateName = srSettings.ReadLine()
+        Dim TextPath As String
+        TextPath = srSettings.ReadLine()
+        srSettings.Close()
         ' Get contents of each file into a string in one step.
-        Dim contents As String = My.Computer.FileSystem.ReadAllText(ekoProcess)
+        Dim contents As String = My.Computer.FileSystem.ReadAllText(TextPath)
         TextBox1.Text = contents
         ' The clipboard is filled only after this box is dismissed.
         MsgBox(contents, vbYesNo, "title bar text")
