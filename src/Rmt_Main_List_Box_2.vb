@@ -45,8 +45,6 @@ Public Class Rmt_Main_List_Box_2
 
     Private Sub SetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SetupToolStripMenuItem.Click
         '7-18-2029==========================================================
-        Dim eko As New System.Diagnostics.Process
-        eko.StartInfo = New ProcessStartInfo("notepad.exe")
         ' This opens the file with the program associated with .txt.
         System.Diagnostics.Process.Start("c:\temp\ok3.txt")
 
