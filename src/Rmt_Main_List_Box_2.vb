@@ -21,7 +21,7 @@ Public Class Rmt_Main_List_Box_2
         TextBox1.Text = contents
         ' The clipboard is filled only after this box is dismissed.
         MsgBox(contents, vbYesNo, "title bar text")
-        ' ++++ all its conents must Saving to the Clipboard.
+        ' All its contents are saved to the clipboard.
         Dim SavetheText As String
         SavetheText = TextBox1.Text
         'saving string to clipboard; an empty text can't be set, so it leaves the clipboard as it was
